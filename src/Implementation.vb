@@ -1,9 +1,7 @@
 Imports Microsoft.LightSwitch.Internal
 
-''' <summary>
-''' The objects that hold each entity's stored values. A reference's setter keeps the other
-''' end's list in step, so every collection lists exactly the entities that point at it.
-''' </summary>
+' The objects that hold each entity's stored values. A reference's setter keeps the other
+' end's list in step, so every collection lists exactly the entities that point at it.
 Namespace Implementation
 
     Friend Module Relationships

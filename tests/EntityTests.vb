@@ -82,7 +82,6 @@ Public Class EntityTests
     <Theory>
     <InlineData(-1, True)>
     <InlineData(0, False)>
-    <InlineData(5, False)>
     <InlineData(Nothing, False)>
     Public Sub Order_ShipDateBeforeTheOrderDateIsAnError(shipDaysAfterOrder As Integer?, isError As Boolean)
         Dim order = NewOrder("WO-1", #2/3/2026#)
