@@ -106,6 +106,9 @@ Public Class EntityTests
 
         order.ShipDate = #2/3/2026#
         _data.SaveChanges()
+
+        order.OrderDate = #2/3/2026 2:30:00 PM#
+        _data.SaveChanges()
     End Sub
 
     <Fact>

@@ -70,7 +70,11 @@ Namespace Microsoft.LightSwitch.Details.Framework.Base
             Return New DataServiceQueryable(Of T)(GetValue(entity, entry))
         End Function
 
+        ''' <summary>
+        ''' A date is stored as the date at midnight, as the runtime stores a date property.
+        ''' </summary>
         Public Shared Sub SetValue(Of T)(entity As TEntity, entry As EntityStorageProperty(Of TEntity, TDetails, T).Entry, value As T)
+            If TypeOf CObj(value) Is Date Then value = DirectCast(CObj(CDate(CObj(value)).Date), T)
             entry.SetImplementationValue(DetailsOf(entity), value)
             entry.OnValueChanged(entity)
         End Sub
