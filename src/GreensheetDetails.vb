@@ -31,13 +31,13 @@ Public NotInheritable Class GreensheetDetails
     End Sub
     
     ''' <summary>
-    ''' The running application, cast to the typed interface for this app's DataWorkspace.
+    ''' The running application, as the typed interface for this app's DataWorkspace.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.LightSwitch.BuildTasks.CodeGen", "11.0.0.0"),  _
      System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private ReadOnly Property Application() As Microsoft.LightSwitch.IApplication(Of DataWorkspace)
         Get
-            Return CType(LightSwitchApplication.Application.Current,Microsoft.LightSwitch.IApplication(Of DataWorkspace))
+            Return LightSwitchApplication.Application.Current
         End Get
     End Property
     
@@ -235,8 +235,7 @@ Public NotInheritable Class GreensheetDetails
             ' The total is worked out only when the parent sheet lists at least one detail
             ' row. If that list is empty, nothing is assigned and the caller's starting value
             ' stays, which is null (set in _QtyTotal_ComputeValue).
-            Dim value As LightSwitchApplication.GreensheetDetails = Me.Greensheet.GreensheetDetails.FirstOrDefault
-            If (Not (value) Is Nothing) Then
+            If Me.Greensheet.GreensheetDetails.FirstOrDefault IsNot Nothing Then
                 ' Example: QtyEa 4 on a sheet with QtyOrdered 25 gives QtyTotal 100.
                 ' PriceTotal is derived from this value, so any change here also changes the
                 ' line price.
@@ -342,7 +341,7 @@ Public NotInheritable Class GreensheetDetails
             LightSwitchApplication.GreensheetDetails.DetailsClass.__GreensheetDetailsEntry = New Microsoft.LightSwitch.Details.Framework.Base.EntityDetails(Of GreensheetDetails, DetailsClass).Entry(AddressOf LightSwitchApplication.GreensheetDetails.DetailsClass.__GreensheetDetails_CreateNew, AddressOf LightSwitchApplication.GreensheetDetails.DetailsClass.__GreensheetDetails_Created, AddressOf LightSwitchApplication.GreensheetDetails.DetailsClass.__GreensheetDetails_AllowSaveWithErrors)
             ' Reading one PropertySetProperties field runs that class's shared initialization.
             ' Every property Entry then exists once DetailsClass has been set up.
-            Dim t0 As Microsoft.LightSwitch.Details.Framework.EntityStorageProperty(Of GreensheetDetails, GreensheetDetails.DetailsClass, Integer).Entry = LightSwitchApplication.GreensheetDetails.DetailsClass.PropertySetProperties.Id
+            Dim initializeEntry As Microsoft.LightSwitch.Details.Framework.EntityStorageProperty(Of GreensheetDetails, GreensheetDetails.DetailsClass, Integer).Entry = LightSwitchApplication.GreensheetDetails.DetailsClass.PropertySetProperties.Id
         End Sub
         
         Private Shared Function __GreensheetDetails_CreateNew(ByVal es As Microsoft.LightSwitch.Framework.EntitySet(Of GreensheetDetails)) As GreensheetDetails
@@ -593,11 +592,11 @@ Public NotInheritable Class GreensheetDetails
             Private Shared Function _Id_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As Integer
                 ' Reads straight from the implementation entity. This is where the stored
                 ' value really lives.
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Id
+                Return d.ImplementationEntity.Id
             End Function
             
             Private Shared Sub _Id_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As Integer)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Id = CType(v,Integer)
+                d.ImplementationEntity.Id = v
             End Sub
             
             Private Shared Sub _Id_OnValueChanged(ByVal e As GreensheetDetails)
@@ -616,11 +615,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _ItemID_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As System.Nullable(Of Decimal)
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).ItemID
+                Return d.ImplementationEntity.ItemID
             End Function
             
             Private Shared Sub _ItemID_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As System.Nullable(Of Decimal))
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).ItemID = CType(v,System.Nullable(Of Decimal))
+                d.ImplementationEntity.ItemID = v
             End Sub
             
             Private Shared Sub _ItemID_OnValueChanged(ByVal e As GreensheetDetails)
@@ -642,11 +641,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _QtyEa_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As Integer
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).QtyEa
+                Return d.ImplementationEntity.QtyEa
             End Function
             
             Private Shared Sub _QtyEa_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As Integer)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).QtyEa = CType(v,Integer)
+                d.ImplementationEntity.QtyEa = v
             End Sub
             
             Private Shared Sub _QtyEa_OnValueChanged(ByVal e As GreensheetDetails)
@@ -688,11 +687,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _Description_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As String
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Description
+                Return d.ImplementationEntity.Description
             End Function
             
             Private Shared Sub _Description_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As String)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Description = CType(v,String)
+                d.ImplementationEntity.Description = v
             End Sub
             
             Private Shared Sub _Description_OnValueChanged(ByVal e As GreensheetDetails)
@@ -711,11 +710,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _Material_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As String
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Material
+                Return d.ImplementationEntity.Material
             End Function
             
             Private Shared Sub _Material_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As String)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Material = CType(v,String)
+                d.ImplementationEntity.Material = v
             End Sub
             
             Private Shared Sub _Material_OnValueChanged(ByVal e As GreensheetDetails)
@@ -734,11 +733,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _MTRs_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As Boolean
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).MTRs
+                Return d.ImplementationEntity.MTRs
             End Function
             
             Private Shared Sub _MTRs_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As Boolean)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).MTRs = CType(v,Boolean)
+                d.ImplementationEntity.MTRs = v
             End Sub
             
             Private Shared Sub _MTRs_OnValueChanged(ByVal e As GreensheetDetails)
@@ -757,11 +756,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _Status_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As String
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Status
+                Return d.ImplementationEntity.Status
             End Function
             
             Private Shared Sub _Status_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As String)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Status = CType(v,String)
+                d.ImplementationEntity.Status = v
             End Sub
             
             Private Shared Sub _Status_OnValueChanged(ByVal e As GreensheetDetails)
@@ -780,11 +779,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _Notes_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As String
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Notes
+                Return d.ImplementationEntity.Notes
             End Function
             
             Private Shared Sub _Notes_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As String)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Notes = CType(v,String)
+                d.ImplementationEntity.Notes = v
             End Sub
             
             Private Shared Sub _Notes_OnValueChanged(ByVal e As GreensheetDetails)
@@ -806,11 +805,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _PriceEach_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As System.Nullable(Of Decimal)
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).PriceEach
+                Return d.ImplementationEntity.PriceEach
             End Function
             
             Private Shared Sub _PriceEach_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As System.Nullable(Of Decimal))
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).PriceEach = CType(v,System.Nullable(Of Decimal))
+                d.ImplementationEntity.PriceEach = v
             End Sub
             
             Private Shared Sub _PriceEach_OnValueChanged(ByVal e As GreensheetDetails)
@@ -829,11 +828,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _Supplier_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As String
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Supplier
+                Return d.ImplementationEntity.Supplier
             End Function
             
             Private Shared Sub _Supplier_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As String)
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Supplier = CType(v,String)
+                d.ImplementationEntity.Supplier = v
             End Sub
             
             Private Shared Sub _Supplier_OnValueChanged(ByVal e As GreensheetDetails)
@@ -865,7 +864,7 @@ Public NotInheritable Class GreensheetDetails
                 Dim result As Decimal
                 ' The result starts at zero, the default Decimal. This is the PriceTotal
                 ' returned whenever PriceTotal_Compute skips its assignment.
-                result = CType(Nothing,Decimal)
+                result = Nothing
                 e.PriceTotal_Compute(result)
                 Return result
             End Function
@@ -886,11 +885,11 @@ Public NotInheritable Class GreensheetDetails
             End Sub
             
             Private Shared Function _RowVersion_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As Byte()
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).RowVersion
+                Return d.ImplementationEntity.RowVersion
             End Function
             
             Private Shared Sub _RowVersion_SetImplementationValue(ByVal d As GreensheetDetails.DetailsClass, ByVal v As Byte())
-                CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).RowVersion = CType(v,Byte())
+                d.ImplementationEntity.RowVersion = v
             End Sub
             
             Private Shared Sub _RowVersion_OnValueChanged(ByVal e As GreensheetDetails)
@@ -916,7 +915,7 @@ Public NotInheritable Class GreensheetDetails
             ''' the entity should use _Greensheet_GetImplementationValue.
             ''' </summary>
             Private Shared Function _Greensheet_GetCoreImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As Microsoft.LightSwitch.Internal.IEntityImplementation
-                Return CType(d.ImplementationEntity,GreensheetDetails.DetailsClass.IImplementation).Greensheet
+                Return d.ImplementationEntity.Greensheet
             End Function
             
             Private Shared Function _Greensheet_GetImplementationValue(ByVal d As GreensheetDetails.DetailsClass) As Greensheet
