@@ -2,7 +2,7 @@ Partial Public Class Greensheet
 #Region "Created"
 
     Private Sub Greensheet_Created()
-        DateEntered = CType(DateTime.Today.ToShortDateString, Date)
+        DateEntered = DateTime.Today
         QtyOrdered = 1
         Rev = "0"
     End Sub
@@ -47,7 +47,7 @@ Partial Public Class Greensheet
 
     Private Sub LaborTotal_Compute(ByRef result As Decimal)
         If LaborEach IsNot Nothing Then
-            Dim dblMinutes As Double = CDbl(CDbl(QtyOrdered) * CDbl(LaborEach))
+            Dim dblMinutes As Double = CDbl(QtyOrdered) * CDbl(LaborEach)
             ' Minutes are rounded to two places before pricing, so 3 × 1.234 = 3.702 becomes 3.70
             ' and prices at 129.50.
             dblMinutes = Math.Round(dblMinutes, 2)
@@ -61,7 +61,7 @@ Partial Public Class Greensheet
         If ASMEEach IsNot Nothing Then
             result = CDec(LaborTotal + MaterialCostTotal + (QtyOrdered * ASMEEach))
         Else
-            result = CDec(LaborTotal + MaterialCostTotal)
+            result = LaborTotal + MaterialCostTotal
         End If
     End Sub
 
@@ -79,7 +79,7 @@ Partial Public Class Greensheet
     Private Sub ExpenseEach_Compute(ByRef result As Decimal)
         ' The quantity check keeps this from dividing by zero.
         If Not ExpenseTotal = 0 And Not QtyOrdered = 0 Then
-            result = CDec(ExpenseTotal / QtyOrdered)
+            result = ExpenseTotal / QtyOrdered
         End If
     End Sub
 
