@@ -47,7 +47,7 @@ Public NotInheritable Class Customer
         Get
             ' The workspace is found through the entity set that holds this customer. So it
             ' follows whatever set was passed to the constructor, not Application.Current.
-            Return DirectCast(DirectCast(DirectCast(Me.Details, Global.Microsoft.LightSwitch.Details.Framework.Base.EntityDetails(Of Customer, Customer.DetailsClass)).EntitySet, Global.Microsoft.LightSwitch.Framework.EntitySet(Of Customer)).Details.DataService.Details.DataWorkspace, DataWorkspace)
+            Return DirectCast(Me.Details.EntitySet.Details.DataService.Details.DataWorkspace, DataWorkspace)
         End Get
     End Property
 
